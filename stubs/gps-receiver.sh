@@ -15,7 +15,7 @@ while [ $# -gt 0 ] && [ "$1" != -- ]; do courses+=("$1"); shift; done
 [ -f "$here/pty-modem.so" ] || gcc -shared -fPIC -o "$here/pty-modem.so" "$here/pty-modem.c" -ldl
 
 socat pty,raw,echo=0,link=/tmp/gps pty,raw,echo=0,link=/tmp/gps-device &
-socat_pid=$!
+socat_pid=$! writer_pid=
 trap 'kill $socat_pid $writer_pid 2>/dev/null' EXIT
 while [ ! -e /tmp/gps-device ]; do sleep 0.1; done
 
