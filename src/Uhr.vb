@@ -1,10 +1,14 @@
 Public Class Uhr
     Public Sub tick(ByVal h, ByVal m, ByVal s, ByVal day, ByVal mon, ByVal j)
 
-        ' The shift comes first, so the title and the hands both show it.
+        ' The shift comes first, so the title, the date and the hands all show it; 23 h goes on
+        ' to 00 h of the next day.
         If CheckBox1.Checked Then
             h = h + 1
-
+            If h = 24 Then
+                Dim nextDay As Date = DateSerial(2000 + j, mon, day).AddDays(1)
+                h = "00" : day = nextDay.ToString("dd") : mon = nextDay.ToString("MM") : j = nextDay.ToString("yy")
+            End If
         End If
         Label1.Text = day & "." & mon & "." & "20" & j
 
@@ -87,8 +91,11 @@ Public Class Uhr
         sp.Dispose()
 
         g.FillEllipse(Brushes.Red, 147, 147, 16, 16)
+        g.Dispose()
 
+        Dim old As Image = PictureBox1.Image
         PictureBox1.Image = clock
+        If old IsNot Nothing Then old.Dispose()
     End Sub
     Private Sub Uhr_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TopMost = True

@@ -15,12 +15,19 @@ Public Class WindowTests
             ' 3 o'clock plus 17° for the minutes: the hour hand lies at 17°, not yet at 47°.
             Assert.Equal(Color.BlueViolet.ToArgb(), handPixel(uhr.PictureBox1.Image, 17, 80))
             Assert.NotEqual(Color.BlueViolet.ToArgb(), handPixel(uhr.PictureBox1.Image, 47, 80))
+            Dim first As Image = uhr.PictureBox1.Image
 
             uhr.CheckBox1.Checked = True
             uhr.tick("15", "35", "19", "23", "03", "26")
             Assert.Equal("16:35:19", uhr.Text)
             Assert.Equal(Color.BlueViolet.ToArgb(), handPixel(uhr.PictureBox1.Image, 47, 80))
             Assert.NotEqual(Color.BlueViolet.ToArgb(), handPixel(uhr.PictureBox1.Image, 17, 80))
+            ' The replaced dial is freed.
+            Assert.Throws(Of ArgumentException)(Function() first.Width)
+
+            uhr.tick("23", "35", "19", "31", "12", "26")
+            Assert.Equal("00:35:19", uhr.Text)
+            Assert.Equal("01.01.2027", uhr.Label1.Text)
         End Using
     End Sub
 
@@ -30,19 +37,24 @@ Public Class WindowTests
             k.tick(84.4)
             Assert.Equal("84.4°", k.TextBox2.Text)
             Assert.Equal("NE", k.Label2.Text)
-            Assert.Equal(Global.GPS.My.Resources.compas_t16023.Size, k.PictureBox1.Image.Size)
+            Dim first As Image = k.PictureBox1.Image
+            Assert.Equal(Global.GPS.My.Resources.compas_t16023.Size, first.Size)
+            ' The next tick frees the replaced image.
+            k.tick(84.4)
+            Assert.Throws(Of ArgumentException)(Function() first.Width)
         End Using
     End Sub
 
     <Theory>
-    <InlineData(10.0, "N")>
-    <InlineData(100.0, "E")>
-    <InlineData(150.0, "SE")>
-    <InlineData(200.0, "S")>
-    <InlineData(250.0, "SW")>
-    <InlineData(300.0, "W")>
-    <InlineData(320.0, "NW")>
-    <InlineData(350.0, "N")>
+    <InlineData(42.0, "N")>
+    <InlineData(45.0, "NE")>
+    <InlineData(90.0, "E")>
+    <InlineData(135.0, "SE")>
+    <InlineData(180.0, "S")>
+    <InlineData(225.0, "SW")>
+    <InlineData(270.0, "W")>
+    <InlineData(315.0, "NW")>
+    <InlineData(330.0, "N")>
     Public Sub CompassNamesEachSector(course As Double, direction As String)
         Using k As New compass()
             k.Label2.Text = ""
@@ -60,9 +72,9 @@ Public Class WindowTests
         Using k As New compass()
             Dim turned As Bitmap = k.rotateImage(dial, 90)
             Assert.Equal(dial.Size, turned.Size)
-            ' The mark at the top, drawn 10 px right and down, goes to the left for heading 90.
-            Assert.Equal(Color.Red.ToArgb(), turned.GetPixel(20, 40).ToArgb())
-            Assert.NotEqual(Color.Red.ToArgb(), turned.GetPixel(60, 20).ToArgb())
+            ' The mark at the top goes to the left for heading 90, about the centre.
+            Assert.Equal(Color.Red.ToArgb(), turned.GetPixel(5, 55).ToArgb())
+            Assert.NotEqual(Color.Red.ToArgb(), turned.GetPixel(50, 10).ToArgb())
             Assert.Equal(Color.Red.ToArgb(), dial.GetPixel(50, 10).ToArgb())
         End Using
     End Sub
