@@ -38,30 +38,30 @@ Public Class Uhr
         g.FillEllipse(Brushes.Silver, 15, 15, 280, 280)
 
         Dim z As Integer = 12
-        Dim k As Integer
-        Dim l As Integer
-        Dim die As Integer
+        Dim x As Integer
+        Dim y As Integer
+        Dim angle As Integer
         ' Twelve numerals 30° apart, starting at the top and going counterclockwise while z counts
         ' down from 12.
-        For die = 90 To 420 Step 30
-            k = 132 + Math.Cos(die * Math.PI / 180) * 120
+        For angle = 90 To 420 Step 30
+            x = 132 + Math.Cos(angle * Math.PI / 180) * 120
             ' Sine is subtracted because screen y grows downward.
-            l = 136 - Math.Sin(die * Math.PI / 180) * 120
+            y = 136 - Math.Sin(angle * Math.PI / 180) * 120
             If z = 12 Then
-                k = k - 7
+                x = x - 7
             End If
 
 
-            g.DrawString(Str(z), f, Brushes.Red, k, l)
+            g.DrawString(Str(z), f, Brushes.Red, x, y)
             z = z - 1
 
         Next
         f.Dispose()
 
-        For die = 90 To 450 Step 6
-            k = 154 + Math.Cos(die * Math.PI / 180) * 135
-            l = 154 - Math.Sin(die * Math.PI / 180) * 135
-            g.FillEllipse(Brushes.BlueViolet, k, l, 3, 3)
+        For angle = 90 To 450 Step 6
+            x = 154 + Math.Cos(angle * Math.PI / 180) * 135
+            y = 154 - Math.Sin(angle * Math.PI / 180) * 135
+            g.FillEllipse(Brushes.BlueViolet, x, y, 3, 3)
         Next
 
         ' Rotate about the pivot (155,155): move it to the origin, rotate, move back; Append keeps
